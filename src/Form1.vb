@@ -1,0 +1,194 @@
+Imports System.IO
+Public Class Form1
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ' ダイアログボックスを表示し、入力ファイルを選択させる
+        Me.OpenFileDialog1.InitialDirectory = "C:\"
+        Me.OpenFileDialog1.Filter = _
+            "テキストファイル(*.dat;*.txt)|*.dat;*.txt|すべてのファイル(*.*)|*.*"
+        Me.OpenFileDialog1.FilterIndex = 0
+        ' タイトル設定
+        Me.OpenFileDialog1.Title = "入力ファイルを選択してください"
+        ' ダイアログボックスを閉じる前に現在のディレクトリを復元
+        Me.OpenFileDialog1.RestoreDirectory = True
+        'OKボタンがクリックされたとき、選択されたファイル名を表示
+        If Me.OpenFileDialog1.ShowDialog() = _
+            Windows.Forms.DialogResult.OK Then
+            Button2.Enabled = True
+            ' Get it from the dialog
+            filename.Text = Me.OpenFileDialog1.FileName
+        End If
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim execcode As String
+        Dim infile As String
+        Dim execfile As String
+        Dim dir1 As String
+        Dim dir2 As String
+        Dim lidir As String
+        Dim i As Integer
+        Dim datetime1 As DateTime
+        Dim datetime2 As DateTime
+        Dim files() As String
+        Dim dirvar As String
+        Dim resauto As Integer
+        Dim tmpdir As String
+        Dim a As String
+
+        a = 1
+        infile = ""
+        execcode = ""
+        dir1 = ""
+        dir2 = ""
+        tmpdir = ""
+
+        If Len(Me.filename.Text) > 0 Then
+            datetime2 = System.IO.File.GetLastWriteTime(Me.filename.Text)
+
+
+
+            ' The path is relative to the current directory, which the dialog leaves unchanged
+            ' because RestoreDirectory is set. Example: "C:\work\case1.dat" becomes
+            ' "dat\case1.dat".
+            infile = "dat\" + System.IO.Path.GetFileName(Me.filename.Text)
+            ' This is read before the Exists check because a missing file gives a fixed
+            ' placeholder time instead of an error.
+            datetime1 = System.IO.File.GetLastWriteTime(infile)
+
+
+            If System.IO.File.Exists(infile) Then
+                ' The copy is refreshed whenever the timestamps differ in either direction. Equal
+                ' timestamps keep the existing copy.
+                Select Case datetime2
+                    Case Is > datetime1
+                        Microsoft.VisualBasic.FileCopy(Me.filename.Text, infile)
+                    Case Is < datetime1
+                        Microsoft.VisualBasic.FileCopy(Me.filename.Text, infile)
+                    Case datetime1
+
+                End Select
+
+            Else
+                Microsoft.VisualBasic.FileCopy(Me.filename.Text, infile)
+
+            End If
+
+            Select Case True
+                Case Me.RadioButton1.Checked
+                    a = 1
+                Case Me.RadioButton2.Checked
+                    a = 2
+                Case Me.RadioButton3.Checked
+                    a = 3
+                Case Me.RadioButton4.Checked
+                    a = 4
+                Case Me.RadioButton5.Checked
+                    a = 5
+            End Select
+            ' For example, "dat\case1.dat 3". If no calculation button is checked, the default of
+            ' 1 is used.
+            execcode = infile & " " & a
+            Dim p1 As System.Diagnostics.Process = _
+                System.Diagnostics.Process.Start("e3.exe", execcode)
+            ' This blocks until the calculator exits, so its result files exist before they are
+            ' collected.
+            p1.WaitForExit()
+
+            '測定項目が形態係数確認の時は形態図を起動する
+            If a = 5 Then
+                execfile = ""
+                Select Case True
+                    Case Me.RadioButton6.Checked
+                        execfile = "dat\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeALL.gchi"
+                    Case Me.RadioButton7.Checked
+                        execfile = "dat\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeLP.gchi"
+                    Case Me.RadioButton8.Checked
+                        execfile = "dat\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeOP.gchi"
+                End Select
+                Dim p2 As System.Diagnostics.Process = _
+                    System.Diagnostics.Process.Start("e3_draw.exe", execfile)
+                p2.WaitForExit()
+
+            End If
+
+            '結果ファイルをオリジナルファイルのディレクトリにコピー
+
+            dir1 = System.IO.Path.GetDirectoryName(infile) + "\"
+            dir2 = System.IO.Path.GetDirectoryName(Me.filename.Text) + "\"
+            ' For example, "dat\case1*.*". This matches every file whose name starts with the
+            ' input's base name, including the copied input itself, so that copy is also moved
+            ' back over the original.
+            lidir = System.IO.Path.GetDirectoryName(infile) + "\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "*.*"
+            ' A value of -1 means nothing matched. The move loop then never runs and files is
+            ' never allocated.
+            resauto = -1
+            ' Dir with a pattern starts the listing, Dir() with no argument continues it, and an
+            ' empty string ends it.
+            dirvar = Dir(lidir, vbNormal)
+            If dirvar <> "" Then
+                resauto = 0
+                ReDim files(resauto)
+                files(resauto) = dirvar
+            End If
+            While dirvar <> ""
+                dirvar = Dir()
+                If dirvar <> "" Then
+                    resauto = resauto + 1
+                    ReDim Preserve files(resauto)
+                    files(resauto) = dirvar
+                End If
+
+            End While
+            i = 0
+            tmpdir = Path.GetFullPath(infile)
+            ' When the chosen file already is the dat copy, the move is skipped so files are not
+            ' moved onto themselves.
+            If tmpdir = Me.filename.Text Then
+
+            Else
+                While i <= resauto
+                    My.Computer.FileSystem.MoveFile(dir1 & files(i), dir2 & files(i), True)
+                    i = i + 1
+                End While
+            End If
+
+            MsgBox("終了")
+        Else
+            MsgBox("ファイルを指定してください")
+        End If
+
+    End Sub
+
+
+    Private Sub 終了ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了ToolStripMenuItem.Click
+        Dim kakunin As Long
+
+
+        kakunin = _
+        MsgBox("KAGE-SUNを終了しますか？", MsgBoxStyle.YesNo, "KAGE-SUN for Windows ver 1.0.0")
+        Select Case kakunin
+            Case MsgBoxResult.Yes
+
+                System.Windows.Forms.Application.Exit()
+            Case MsgBoxResult.No
+                Exit Sub
+        End Select
+    End Sub
+
+    Private Sub バージョン情報AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バージョン情報AToolStripMenuItem.Click
+        AboutBox1.Show()
+    End Sub
+
+    Private Sub マニュアルToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles マニュアルToolStripMenuItem.Click
+
+        Dim p3 As System.Diagnostics.Process = _
+            System.Diagnostics.Process.Start("manual.pdf")
+
+        Exit Sub
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+End Class
