@@ -50,7 +50,7 @@ Public Class Form1
             ' The path is relative to the current directory, which the dialog leaves unchanged
             ' because RestoreDirectory is set. Example: "C:\work\case1.dat" becomes
             ' "dat\case1.dat".
-            infile = "dat\" + System.IO.Path.GetFileName(Me.filename.Text)
+            infile = System.IO.Path.Combine("dat", System.IO.Path.GetFileName(Me.filename.Text))
             ' This is read before the Exists check because a missing file gives a fixed
             ' placeholder time instead of an error.
             datetime1 = System.IO.File.GetLastWriteTime(infile)
@@ -99,11 +99,11 @@ Public Class Form1
                 execfile = ""
                 Select Case True
                     Case Me.RadioButton6.Checked
-                        execfile = "dat\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeALL.gchi"
+                        execfile = System.IO.Path.Combine("dat", System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeALL.gchi")
                     Case Me.RadioButton7.Checked
-                        execfile = "dat\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeLP.gchi"
+                        execfile = System.IO.Path.Combine("dat", System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeLP.gchi")
                     Case Me.RadioButton8.Checked
-                        execfile = "dat\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeOP.gchi"
+                        execfile = System.IO.Path.Combine("dat", System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeOP.gchi")
                 End Select
                 Dim p2 As System.Diagnostics.Process = _
                     System.Diagnostics.Process.Start("e3_draw.exe", execfile)

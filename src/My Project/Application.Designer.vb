@@ -1,0 +1,11 @@
+Namespace My
+
+    'アプリケーション フレームワークの起動時に Form1 をメイン フォームにします。
+    Partial Friend Class MyApplication
+
+        <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.KAGE_SUN.Form1
+        End Sub
+    End Class
+End Namespace
