@@ -85,14 +85,15 @@ Public Class Form1
                 Case Me.RadioButton5.Checked
                     a = 5
             End Select
-            ' For example, "dat\case1.dat 3". If no calculation button is checked, the default of
-            ' 1 is used.
-            execcode = infile & " " & a
+            ' For example, "dat\case 1.dat" 3, quotes included, so that a name with spaces stays
+            ' one argument. If no calculation button is checked, the default of 1 is used.
+            execcode = """" & infile & """ " & a
             Dim p1 As System.Diagnostics.Process = _
                 System.Diagnostics.Process.Start("e3.exe", execcode)
             ' This blocks until the calculator exits, so its result files exist before they are
             ' collected.
             p1.WaitForExit()
+            p1.Dispose()
 
             '測定項目が形態係数確認の時は形態図を起動する
             If a = 5 Then
@@ -106,8 +107,9 @@ Public Class Form1
                         execfile = System.IO.Path.Combine("dat", System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "_placeOP.gchi")
                 End Select
                 Dim p2 As System.Diagnostics.Process = _
-                    System.Diagnostics.Process.Start("e3_draw.exe", execfile)
+                    System.Diagnostics.Process.Start("e3_draw.exe", """" & execfile & """")
                 p2.WaitForExit()
+                p2.Dispose()
 
             End If
 

@@ -5,11 +5,13 @@ Public Class RunTests
     Private Declare Function open Lib "libc" (ByVal path As String, ByVal flags As Integer, ByVal mode As Integer) As Integer
     Private Declare Function close Lib "libc" (ByVal fd As Integer) As Integer
 
-    ' 計算項目 1-4: e3.exe の結果が入力ファイルの横に戻り、dat は空になる
-    <Fact>
-    Public Sub CalculationBringsResultBesideInputAndEmptiesDat()
+    ' 計算項目 1-4: e3.exe の結果が入力ファイルの横に戻り、dat は空になる（名前に空白があっても）
+    <Theory>
+    <InlineData("case1")>
+    <InlineData("case 1")>
+    Public Sub CalculationBringsResultBesideInputAndEmptiesDat(ByVal name As String)
         StartFolder()
-        Dim input As String = WriteInput("case1.dat", "a", "b")
+        Dim input As String = WriteInput(name & ".dat", "a", "b")
         Using f As New Form1
             f.Show()
             Choose(f, input)
@@ -18,7 +20,7 @@ Public Class RunTests
             f.Button2.PerformClick()
             Assert.Equal("終了", message())
         End Using
-        Dim result As String = File.ReadAllText(Path.Combine(Path.GetDirectoryName(input), "case1_result.txt"))
+        Dim result As String = File.ReadAllText(Path.Combine(Path.GetDirectoryName(input), name & "_result.txt"))
         Assert.Contains("計算項目 3", result)
         Assert.Contains("2 行", result)
         Assert.True(File.Exists(input))
@@ -26,10 +28,12 @@ Public Class RunTests
     End Sub
 
     ' 入力ファイルの確認で LP: e3_draw.exe が LP の形態図ファイルを受け取り、.gchi ファイルは入力の横に戻る
-    <Fact>
-    Public Sub CheckWithLpDrawsLpFileAndBringsGchiBack()
+    <Theory>
+    <InlineData("case2")>
+    <InlineData("case 2")>
+    Public Sub CheckWithLpDrawsLpFileAndBringsGchiBack(ByVal name As String)
         StartFolder()
-        Dim input As String = WriteInput("case2.dat", "wall")
+        Dim input As String = WriteInput(name & ".dat", "wall")
         Dim output As String = Path.GetTempFileName()
         Using f As New Form1
             f.Show()
@@ -51,10 +55,10 @@ Public Class RunTests
             End Try
         End Using
         Dim drawn As String = File.ReadAllText(output)
-        Assert.Contains("形態図 " & Path.Combine("dat", "case2_placeLP.gchi"), drawn)
+        Assert.Contains("形態図 " & Path.Combine("dat", name & "_placeLP.gchi"), drawn)
         Assert.Contains("面 LP" & vbLf & "wall", drawn)
         For Each place As String In New String() {"ALL", "LP", "OP"}
-            Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(input), "case2_place" & place & ".gchi")))
+            Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(input), name & "_place" & place & ".gchi")))
         Next
     End Sub
 
