@@ -33,9 +33,9 @@ Public Class Form1
         Dim dirvar As String
         Dim resauto As Integer
         Dim tmpdir As String
-        Dim a As String
+        Dim item As String
 
-        a = 1
+        item = 1
         infile = ""
         execcode = ""
         dir1 = ""
@@ -75,19 +75,19 @@ Public Class Form1
 
             Select Case True
                 Case Me.RadioButton1.Checked
-                    a = 1
+                    item = 1
                 Case Me.RadioButton2.Checked
-                    a = 2
+                    item = 2
                 Case Me.RadioButton3.Checked
-                    a = 3
+                    item = 3
                 Case Me.RadioButton4.Checked
-                    a = 4
+                    item = 4
                 Case Me.RadioButton5.Checked
-                    a = 5
+                    item = 5
             End Select
             ' For example, "dat\case 1.dat" 3, quotes included, so that a name with spaces stays
             ' one argument. If no calculation button is checked, the default of 1 is used.
-            execcode = """" & infile & """ " & a
+            execcode = """" & infile & """ " & item
             Dim p1 As System.Diagnostics.Process = _
                 System.Diagnostics.Process.Start("e3.exe", execcode)
             ' This blocks until the calculator exits, so its result files exist before they are
@@ -96,7 +96,7 @@ Public Class Form1
             p1.Dispose()
 
             '測定項目が形態係数確認の時は形態図を起動する
-            If a = 5 Then
+            If item = 5 Then
                 execfile = ""
                 Select Case True
                     Case Me.RadioButton6.Checked
