@@ -25,14 +25,14 @@ Public Class Form1
         Dim execfile As String
         Dim dir1 As String
         Dim dir2 As String
-        Dim lidir As String
+        Dim pattern As String
         Dim i As Integer
         Dim datetime1 As DateTime
         Dim datetime2 As DateTime
         Dim files() As String
         Dim dirvar As String
-        Dim resauto As Integer
-        Dim tmpdir As String
+        Dim lastindex As Integer
+        Dim fullinfile As String
         Dim item As String
 
         item = 1
@@ -40,7 +40,7 @@ Public Class Form1
         execcode = ""
         dir1 = ""
         dir2 = ""
-        tmpdir = ""
+        fullinfile = ""
 
         If Len(Me.filename.Text) > 0 Then
             datetime2 = System.IO.File.GetLastWriteTime(Me.filename.Text)
@@ -120,35 +120,35 @@ Public Class Form1
             ' For example, "dat\case1*.*". This matches every file whose name starts with the
             ' input's base name, including the copied input itself, so that copy is also moved
             ' back over the original.
-            lidir = System.IO.Path.GetDirectoryName(infile) + "\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "*.*"
+            pattern = System.IO.Path.GetDirectoryName(infile) + "\" + System.IO.Path.GetFileNameWithoutExtension(Me.filename.Text) + "*.*"
             ' A value of -1 means nothing matched. The move loop then never runs and files is
             ' never allocated.
-            resauto = -1
+            lastindex = -1
             ' Dir with a pattern starts the listing, Dir() with no argument continues it, and an
             ' empty string ends it.
-            dirvar = Dir(lidir, vbNormal)
+            dirvar = Dir(pattern, vbNormal)
             If dirvar <> "" Then
-                resauto = 0
-                ReDim files(resauto)
-                files(resauto) = dirvar
+                lastindex = 0
+                ReDim files(lastindex)
+                files(lastindex) = dirvar
             End If
             While dirvar <> ""
                 dirvar = Dir()
                 If dirvar <> "" Then
-                    resauto = resauto + 1
-                    ReDim Preserve files(resauto)
-                    files(resauto) = dirvar
+                    lastindex = lastindex + 1
+                    ReDim Preserve files(lastindex)
+                    files(lastindex) = dirvar
                 End If
 
             End While
             i = 0
-            tmpdir = Path.GetFullPath(infile)
+            fullinfile = Path.GetFullPath(infile)
             ' When the chosen file already is the dat copy, the move is skipped so files are not
             ' moved onto themselves.
-            If tmpdir = Me.filename.Text Then
+            If fullinfile = Me.filename.Text Then
 
             Else
-                While i <= resauto
+                While i <= lastindex
                     My.Computer.FileSystem.MoveFile(dir1 & files(i), dir2 & files(i), True)
                     i = i + 1
                 End While
