@@ -183,8 +183,7 @@ Public Class Form1
 
     Private Sub マニュアルToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles マニュアルToolStripMenuItem.Click
 
-        Dim p3 As System.Diagnostics.Process = _
-            System.Diagnostics.Process.Start("manual.pdf")
+        System.Diagnostics.Process.Start("manual.pdf")
 
         Exit Sub
 
