@@ -6,9 +6,14 @@ Public Class MenuTests
         Dim input As String = WriteInput("case4.dat", "a")
         Using f As New Form1
             f.Show()
+            ' ダイアログが覚えているフォルダーが消えていると、フルパスを入れても開けないので、先に入力のフォルダーへ移ります
             Answer(Sub(dialog)
-                       dialog.Controls.OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = input
-                       dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Open").PerformClick()
+                       Dim name As ComboBox = dialog.Controls.OfType(Of ComboBox)().Single(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
+                       Dim open As Button = dialog.Controls.OfType(Of Button)().Single(Function(b) b.Text = "Open")
+                       name.Text = Path.GetDirectoryName(input)
+                       open.PerformClick()
+                       name.Text = input
+                       open.PerformClick()
                    End Sub)
             f.Button1.PerformClick()
             Assert.Equal(input, f.filename.Text)
